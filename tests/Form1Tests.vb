@@ -20,6 +20,11 @@ Public Class Form1Tests
 		Return form
 	End Function
 
+	' The buttons that start disabled and that Initialize enables.
+	Private Function DeviceButtons(ByVal form As Form1) As Button()
+		Return {form.cmdSet, form.cmdRST, form.cmdCLS, form.cmdSend, form.cmdRead, form.cmdIFC, form.cmdFindLstn, form.cmdSpoll, form.cmdDevClr}
+	End Function
+
 	Private Sub SetAddress(ByVal form As Form1, ByVal typed As String)
 		form.txtAddr.Text = typed
 		form.cmdSet.PerformClick()
@@ -36,7 +41,7 @@ Public Class Form1Tests
 			Assert.Equal("Revised 05-02-2007", form.txtRev.Text)
 			Assert.Equal("4", form.txtAddr.Text)
 			Assert.True(form.cmdInitialize.Enabled And form.cmdTrig.Enabled And form.cmdExit.Enabled)
-			For Each button As Button In {form.cmdSet, form.cmdRST, form.cmdCLS, form.cmdSend, form.cmdRead, form.cmdIFC, form.cmdFindLstn, form.cmdSpoll, form.cmdDevClr}
+			For Each button As Button In DeviceButtons(form)
 				Assert.False(button.Enabled, button.Name)
 			Next
 			Assert.True(form.ckLF.Checked And form.ckAuto.Checked)
@@ -47,7 +52,7 @@ Public Class Form1Tests
 	<Fact>
 	Public Sub InitializeEnablesTheDeviceButtons()
 		Using form As Form1 = Initialized()
-			For Each button As Button In {form.cmdSet, form.cmdRST, form.cmdCLS, form.cmdSend, form.cmdRead, form.cmdIFC, form.cmdFindLstn, form.cmdSpoll, form.cmdDevClr}
+			For Each button As Button In DeviceButtons(form)
 				Assert.True(button.Enabled, button.Name)
 			Next
 			Assert.False(form.txtError.Visible)
