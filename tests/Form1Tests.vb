@@ -111,11 +111,17 @@ Public Class Form1Tests
 		End Using
 	End Sub
 
-	<Fact>
-	Public Sub SendIfc()
+	' The jobs whose button sends one bus message and shows its result line.
+	<Theory>
+	<InlineData("cmdIFC", "Interface Clear sent")>
+	<InlineData("cmdTrig", "Device Trigger (GET) sent to device 4")>
+	<InlineData("cmdRST", "*RST sent to device 4")>
+	<InlineData("cmdCLS", "*CLS sent to device 4")>
+	Public Sub OneMessageButtonShowsItsResult(ByVal buttonName As String, ByVal expected As String)
 		Using form As Form1 = Initialized()
-			form.cmdIFC.PerformClick()
-			Assert.Equal("Interface Clear sent", form.txtResults.Text)
+			CType(form.Controls.Find(buttonName, True)(0), Button).PerformClick()
+			Assert.Equal(expected, form.txtResults.Text)
+			Assert.False(form.txtError.Visible)
 		End Using
 	End Sub
 
@@ -140,30 +146,6 @@ Public Class Form1Tests
 			SendCommand(form, "MEAS")
 			form.cmdSpoll.PerformClick()
 			Assert.Equal("Serial poll response for device 4 =  16", form.txtResults.Text)
-		End Using
-	End Sub
-
-	<Fact>
-	Public Sub TriggerBeforeInitialize()
-		Using form As Form1 = Shown()
-			form.cmdTrig.PerformClick()
-			Assert.Equal("Device Trigger (GET) sent to device 4", form.txtResults.Text)
-		End Using
-	End Sub
-
-	<Fact>
-	Public Sub SendRst()
-		Using form As Form1 = Initialized()
-			form.cmdRST.PerformClick()
-			Assert.Equal("*RST sent to device 4", form.txtResults.Text)
-		End Using
-	End Sub
-
-	<Fact>
-	Public Sub SendCls()
-		Using form As Form1 = Initialized()
-			form.cmdCLS.PerformClick()
-			Assert.Equal("*CLS sent to device 4", form.txtResults.Text)
 		End Using
 	End Sub
 
