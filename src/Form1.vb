@@ -114,7 +114,7 @@ Friend Class Form1
 
 		Call FindLstn(Bd, addrlist, Devlist, AddrMask) 'Call Findlstn
 		If ibsta And &H8000I Then
-			If ((iberr And -1) Or (iberr And -1)) Then
+			If iberr = 20 Then 'ETAB: the list is full, the devices found are still listed
 				GoTo Donefind
 			End If
 			Call gpiberr("FindLstn error") 'print error message and exit
@@ -177,7 +177,7 @@ Donefind:
 				founddev = 0
 			Case Else
 				Call Beep()
-				txtResults.Text = ("FindLstn: Undetermined results - GPIB32Funcs.ibcnt = " = Str(ibcnt))
+				txtResults.Text = ("FindLstn: Undetermined results - GPIB32Funcs.ibcnt = " & Str(ibcnt))
 				FoundFlg = 0
 				founddev = 0
 		End Select
@@ -363,15 +363,17 @@ InitError:
 		' The controller's own address is rejected before any range parsing.
 		If saddr1 <> Ctlraddr Then 'if selected address is controller's address
 			FoundFlg = 0 'then just treat as if no device was found
-			If saddr1 >= 100 And saddr1 <= 3030 Then
+			' A 3- or 4-character entry whose last two digits, the secondary, exceed 30 gets the range error.
+			If saddr1 >= 100 And saddr1 <= 3030 And (Len(txtAddr.Text) > 4 Or Val(Strings.Right(txtAddr.Text, 2)) <= 30) Then
 				lenaddrstr = Len(txtAddr.Text)
 				If lenaddrstr = 3 Then
 					saddr = Val(Strings.Left(txtAddr.Text, 1))
 					saddr1 = Val(Mid(txtAddr.Text, 2, 2)) + 96
 					' A 3-character entry splits as 1 primary digit plus 2 secondary digits, and
 					' the secondary gets 96 added. It is then packed as secondary*256 + primary.
-					' For example, "105" gives 101*256 + 1 = 25857. The largest entry, "3030",
-					' gives 126*256 + 30 = 32286, which still fits in a Short.
+					' For example, "105" gives 101*256 + 1 = 25857. A secondary above 30 got the
+					' range error, so the largest entry, "3030", gives 126*256 + 30 = 32286, which
+					' still fits in a Short.
 					addr = CType(saddr1 * 256 + saddr, Short)
 				ElseIf lenaddrstr = 4 Then
 					' A 4-character entry uses 2 primary digits, so "1230" gives 126*256 + 12 =

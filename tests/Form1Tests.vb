@@ -90,6 +90,9 @@ Public Class Form1Tests
 			Assert.StartsWith("New Device address same as Controller's address", form.txtResults.Text)
 			SetAddress(form, "31")
 			Assert.StartsWith("Device Address outside of 0 to 30 or 100 to 3030 range", form.txtResults.Text)
+			' A secondary above 30.
+			SetAddress(form, "199")
+			Assert.StartsWith("Device Address outside of 0 to 30 or 100 to 3030 range", form.txtResults.Text)
 			SetAddress(form, "3031")
 			Assert.StartsWith("Device Address outside of 0 to 30 or 100 to 3030 range", form.txtResults.Text)
 			SetAddress(form, "01050")
