@@ -136,7 +136,7 @@ Public Class Form1Tests
 			Assert.Equal("Selected Device Clear sent to device 4", form.txtResults.Text)
 			form.cmdRead.PerformClick()
 			Assert.True(form.txtError.Visible)
-			Assert.StartsWith("Receive Error", form.txtError.Text)
+			Assert.Equal("Receive Error  ibsta = &H8100  iberr = 6  ibcnt = 0", form.txtError.Text)
 		End Using
 	End Sub
 
@@ -178,16 +178,6 @@ Public Class Form1Tests
 			form.cmdRead.PerformClick()
 			Assert.Equal("VOLT 5", form.txtResults.Text)
 			Assert.False(form.txtError.Visible)
-		End Using
-	End Sub
-
-	<Fact>
-	Public Sub ReadWithNothingWaitingShowsTheTimeout()
-		Using form As Form1 = Initialized()
-			form.cmdDevClr.PerformClick()
-			form.cmdRead.PerformClick()
-			Assert.True(form.txtError.Visible)
-			Assert.Equal("Receive Error  ibsta = &H8100  iberr = 6  ibcnt = 0", form.txtError.Text)
 		End Using
 	End Sub
 
