@@ -80,7 +80,6 @@ Friend Class Form1
 		Dim reladdr As Short
 		Dim maxi As Short
 
-		Dim p As Integer
 		devstr = ""
 
 		txtError.Visible = False
@@ -157,8 +156,7 @@ Donefind:
 '----------------------------------------------------------------
 		' Print out results. If one or more devices found.
 		'----------------------------------------------------------------
-		p = ibcnt 'Assign ibcnt value to p. Used only to simplify case statement.
-		Select Case p
+		Select Case ibcnt
 			Case Is > 63
 				Call Beep()
 				txtError.Text = "Found " & Str(FoundNum) & " devices, check system and retry"
@@ -177,7 +175,7 @@ Donefind:
 				founddev = 0
 			Case Else
 				Call Beep()
-				txtResults.Text = ("FindLstn: Undetermined results - GPIB32Funcs.ibcnt = " & Str(ibcnt))
+				txtResults.Text = "FindLstn: Undetermined results - GPIB32Funcs.ibcnt = " & Str(ibcnt)
 				FoundFlg = 0
 				founddev = 0
 		End Select
@@ -205,7 +203,6 @@ done:
 	End Sub
 
 	Private Sub cmdInitialize_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdInitialize.Click
-		Dim vbignr As Short
 		Dim Devch As Short
 
 		' Each step below jumps to InitError on failure. Because of that, the device buttons are
@@ -243,9 +240,8 @@ done:
 
 		'Set the Remote Enable line to allow devices on GPIB to come
 		'under the control of the controller.
-		vbignr = 1 'bus State
 		' A nonzero value asserts Remote Enable so devices accept remote control.
-		Call ibsre(Bd, vbignr) 'control message SRE
+		Call ibsre(Bd, 1) 'control message SRE
 
 		If ibsta And &H8000I Then
 			Call gpiberr("ibsre Error") 'print error message and exit
@@ -288,7 +284,7 @@ InitError:
 
 		' Receive gets a fresh copy of the 80-space buffer. RTrim then removes the padding that
 		' the reply did not overwrite.
-		rd = (SPACE80S)
+		rd = SPACE80S
 
 		Call Receive(Bd, addr, rd, 2)
 
@@ -341,7 +337,7 @@ InitError:
 			txtError.Visible = False
 			' An automatic read-back happens only for query commands, meaning those containing
 			' "?", and only when Auto Query is checked.
-			If (ckAuto.CheckState = System.Windows.Forms.CheckState.Checked) And ((InStr(cmdata, "?") <> 0)) Then
+			If (ckAuto.CheckState = System.Windows.Forms.CheckState.Checked) And (InStr(cmdata, "?") <> 0) Then
 				' This calls the Read handler directly so the reply replaces the "Send String"
 				' text.
 				Call cmdRead_Click(cmdRead, New System.EventArgs())
@@ -374,13 +370,13 @@ InitError:
 					' For example, "105" gives 101*256 + 1 = 25857. A secondary above 30 got the
 					' range error, so the largest entry, "3030", gives 126*256 + 30 = 32286, which
 					' still fits in a Short.
-					addr = CType(saddr1 * 256 + saddr, Short)
+					addr = saddr1 * 256 + saddr
 				ElseIf lenaddrstr = 4 Then
 					' A 4-character entry uses 2 primary digits, so "1230" gives 126*256 + 12 =
 					' 32268.
 					saddr = Val(Strings.Left(txtAddr.Text, 2))
 					saddr1 = Val(Mid(txtAddr.Text, 3, 2)) + 96
-					addr = CType(saddr1 * 256 + saddr, Short)
+					addr = saddr1 * 256 + saddr
 				Else
 					txtError.Text = "Length of address is out of range, reenter"
 					txtError.Visible = True
@@ -437,14 +433,12 @@ SetError:
 	''' passes.
 	''' </summary>
 	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Dim tmp As String
 		NL = Chr(13) & Chr(10) 'Set to point to "new line"
 		' SPACE80S is filled here and is copied as the receive buffer on every read.
 		SPACE80S = Space(80)
-		tmp = "Revised 05-02-2007"
 
 
-		txtRev.Text = tmp
+		txtRev.Text = "Revised 05-02-2007"
 		txtError.Text = ""
 		txtResults.Text = ""
 
