@@ -30,14 +30,14 @@ Friend Class Form1
 
 	Private Sub cmdCLS_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCLS.Click
 		Dim cmdata As String
-		Dim lenstr As Short
+		Dim eotmode As Short
 
 		cmdata = "*CLS"
 		txtResults.Text = "" 'clear response window
 		txtCmd.Text = "" 'clear command window
-		lenstr = 1 'choose CR or LF for termination
+		eotmode = 1 'choose CR or LF for termination
 
-		Call Send(Bd, addr, cmdata, lenstr)
+		Call Send(Bd, addr, cmdata, eotmode)
 
 		' The &H8000 bit of ibsta marks a failed call. Each handler checks it right after the
 		' call, before anything else can change ibsta.
@@ -74,18 +74,18 @@ Friend Class Form1
 		Dim v As Short
 		Dim cnt As Short
 		Dim retdevice As Short
-		Dim AddrMask As Short
-		Dim retval As Short
+		Dim limit As Short
+		Dim highbyte As Short
 		Dim lastaddr As Short
 		Dim reladdr As Short
-		Dim maxi As Short
+		Dim firstaddr As Short
 
 		devstr = ""
 
 		txtError.Visible = False
 		txtCmd.Text = ""
-		AddrMask = 32 'exclude controller's address
-		maxi = 0
+		limit = 32 'room for 32 devices in Devlist
+		firstaddr = 0
 		txtResults.Text = "FindLstn: Wait while looking for devices"
 		txtResults.Refresh()
 		'----------------------------------------------------------------
@@ -111,7 +111,7 @@ Friend Class Form1
 		'Call Findlstn to find ALL listeners on GPIB
 		'----------------------------------------------------------------
 
-		Call FindLstn(Bd, addrlist, Devlist, AddrMask) 'Call Findlstn
+		Call FindLstn(Bd, addrlist, Devlist, limit) 'Call Findlstn
 		If ibsta And &H8000I Then
 			If iberr = 20 Then 'ETAB: the list is full, the devices found are still listed
 				GoTo Donefind
@@ -130,15 +130,15 @@ Donefind:
 			'--check if device listed is multiice card w/more than 1 address--
 			If Devlist(lastaddr) > 24576 Then
 				' The values here are positive, so Int of the quotient yields the high byte.
-				retval = Int(Devlist(lastaddr) / 256)
-				retdevice = Devlist(lastaddr) - retval * 256
+				highbyte = Int(Devlist(lastaddr) / 256)
+				retdevice = Devlist(lastaddr) - highbyte * 256
 				' This rebuilds the typed address form. For example, 25857 gives a high byte of
 				' 101 and a low byte of 1, so 1*100 + (101 - 96) = 105.
-				reladdr = retdevice * 100 + (retval - 96)
+				reladdr = retdevice * 100 + (highbyte - 96)
 				devstr = devstr & Str(reladdr) & " " 'create a list of all addresses found
 				If lastaddr = 0 Then 'check if first address found and save it
 					founddev = reladdr
-					maxi = Devlist(lastaddr)
+					firstaddr = Devlist(lastaddr)
 					FoundFlg = 1
 				End If
 				'--if regular address then just store away w/o change--
@@ -146,7 +146,7 @@ Donefind:
 				devstr = devstr & Str(Devlist(lastaddr)) & " " 'create a list of all addresses found
 				If lastaddr = 0 Then 'check if first address found and save it
 					founddev = Devlist(lastaddr)
-					maxi = Devlist(lastaddr)
+					firstaddr = Devlist(lastaddr)
 					FoundFlg = 1
 				End If
 			End If
@@ -183,8 +183,8 @@ Donefind:
 done:
 		txtAddr.Text = Str(founddev) 'If first found device is not controller's address, set the first found address as the new address.
 		' addr takes the packed bus value of the first device, while txtAddr shows its readable
-		' form. When no device or an error occurs, maxi is still 0.
-		addr = maxi
+		' form. When no device or an error occurs, firstaddr is still 0.
+		addr = firstaddr
 	End Sub
 
 
@@ -300,14 +300,14 @@ InitError:
 
 	Private Sub cmdRST_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRST.Click
 		Dim cmdata As String
-		Dim lenstr As Short
+		Dim eotmode As Short
 
 		cmdata = "*RST"
 		txtResults.Text = "" 'clear response window
 		txtCmd.Text = "" 'clear command window
-		lenstr = 1 'choose CR or LF for termination
+		eotmode = 1 'choose CR or LF for termination
 
-		Call Send(Bd, addr, cmdata, lenstr)
+		Call Send(Bd, addr, cmdata, eotmode)
 
 		If ibsta And &H8000I Then
 			Call gpiberr("Send error")
@@ -321,13 +321,13 @@ InitError:
 
 	Private Sub cmdSend_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSend.Click
 		Dim cmdata As String
-		Dim lenstr As Short
+		Dim eotmode As Short
 
 		cmdata = txtCmd.Text 'Accept as typed
 		txtResults.Text = "" 'clear response window
-		lenstr = 1 'choose CR or LF for termination
+		eotmode = 1 'choose CR or LF for termination
 
-		Call Send(Bd, addr, cmdata, lenstr)
+		Call Send(Bd, addr, cmdata, eotmode)
 
 		If ibsta And &H8000I Then
 			Call gpiberr("Send error")
